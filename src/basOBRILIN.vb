@@ -73,5 +73,12 @@ Module basOBRILIN
         End If
     End Sub
 
+    Sub OpenURL(ByVal URL As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", URL)
+        Else
+            Process.Start(URL)
+        End If
+    End Sub
 
 End Module
