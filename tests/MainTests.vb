@@ -1,7 +1,25 @@
+Imports System.IO
+Imports System.Threading
 Imports Windows_Convert
 Imports Xunit
 
 Public Class MainTests
+
+    ' Points the stand-in browser of stubs/ at a new file and returns its path.
+    Private Shared Function BrowserLog() As String
+        Dim log As String = Path.GetTempFileName()
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("../../../../stubs") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Return log
+    End Function
+
+    Private Shared Function Opened(ByVal log As String) As String
+        For i As Integer = 1 To 50
+            If File.ReadAllText(log) <> "" Then Exit For
+            Thread.Sleep(100)
+        Next
+        Return File.ReadAllText(log).Trim()
+    End Function
 
     <Fact>
     Public Sub MainWindowShowsTrialHeaderAndFooter()
@@ -12,5 +30,31 @@ Public Class MainTests
         Assert.Equal(APP_NAME, form.lblTITLE.Text)
         Assert.Equal(APP_SHORT_DESC, form.lblShortDesc.Text)
         Assert.Equal(form.ClientRectangle.Height - 10, form.Panel1.Bottom)
+    End Sub
+
+    <Fact>
+    Public Sub OrderNowOpensOrderPage()
+        Dim log As String = BrowserLog()
+        Windows_Convert.My.Forms.Main.Show()
+        Windows_Convert.My.Forms.Main.ORDERBUTTON.PerformClick()
+        Assert.Equal("http://www.examplevendor.example/order/windows-batch-convert-to-uppercase", Opened(log))
+    End Sub
+
+    <Fact>
+    Public Sub LicensedVersionHidesOrderButtonAndOpensProductPage()
+        Dim log As String = BrowserLog()
+        Dim form = Windows_Convert.My.Forms.Main
+        form.Show()
+        IS_TRIAL_VERSION = False
+        Try
+            INIT_OBRILIN()
+            Assert.False(form.ORDERBUTTON.Visible)
+            Assert.Equal(APP_NAME, form.Text)
+            OPEN_ORDERING_URL()
+            Assert.Equal("http://www.examplevendor.example/products/windows-batch-convert-to-uppercase", Opened(log))
+        Finally
+            IS_TRIAL_VERSION = True
+            form.Close()
+        End Try
     End Sub
 End Class
