@@ -5,11 +5,15 @@ Imports Xunit
 
 Public Class MainTests
 
-    ' Points the stand-in browser of stubs/ at a new file and returns its path.
+    ' Puts the stand-in browser of stubs/ first on PATH.
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("../../../../stubs") & ":" & Environment.GetEnvironmentVariable("PATH"))
+    End Sub
+
+    ' Points the stand-in browser at a new file and returns its path.
     Private Shared Function BrowserLog() As String
         Dim log As String = Path.GetTempFileName()
         Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
-        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("../../../../stubs") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Return log
     End Function
 
