@@ -47,7 +47,7 @@ Module basOBRILIN
         Main.lblShortDesc.Text = APP_SHORT_DESC
 
 
-        Main.ICO.Left = 10
+        Main.ICO.Left = LeftOffset
         Main.ICO.Top = 3
 
         Main.lblTITLE.Left = Main.ICO.Right + 7
